@@ -1,0 +1,50 @@
+Partial Public Class Ribbon1
+    Inherits Microsoft.Office.Tools.Ribbon.RibbonBase
+
+    Friend WithEvents Button36 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Menu3 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Menu4 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Button37 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button38 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button39 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button40 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button41 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button42 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button43 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button44 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button45 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button46 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Menu6 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Button47 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button48 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Menu5 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Button50 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button49 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button51 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button52 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button53 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button54 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Menu7 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Button55 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button56 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button57 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button58 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button59 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button60 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button61 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Menu8 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Button68 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button69 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button70 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Menu9 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Button62 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button63 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button64 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button65 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button66 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button67 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Menu10 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Button71 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button72 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button73 As Microsoft.Office.Tools.Ribbon.RibbonButton
+End Class
