@@ -108,7 +108,7 @@ Abcd:
                     Rng.Text = Format(myText, "#,##0.00")
                     zishu2 = zishu2 + Rng.Text.Length       '累计替换之后的字符长度
                 End If
-                s = Rng.End + 2
+                s = Rng.End + 1
                 GoTo Loop1
             Loop
         End With
@@ -328,7 +328,11 @@ Abcd:
         ' Walks backwards because rewriting a paragraph's text can change the paragraph list.
         For i = j To 1 Step -1
             Par = Sel.Paragraphs.Item(i)
-            Par.Range.Text = Trim(Par.Range.Text)
+            ' The paragraph mark is left out of the trimmed range, so trailing spaces go too.
+            With Par.Range
+                .SetRange(.Start, .End - 1)
+                .Text = Trim(.Text)
+            End With
         Next i
     End Sub
 
@@ -457,6 +461,27 @@ Abcd:
                         myField.Code.Text = s
                     End If
                     ' Every field is updated, even those whose code was not rewritten.
+                    myField.Update()
+                Next
+                MsgBox("操作成功！", , "独孤九剑")
+            End If
+        End With
+    End Sub
+
+    Private Sub Button50_Click(sender As Object, e As RibbonControlEventArgs) Handles Button50.Click
+        Dim a As Word.Application
+        On Error Resume Next
+        a = Globals.ThisAddIn.Application
+        With a
+            If .ActiveDocument.Fields.Count = 0 Then
+                MsgBox("当前文档没有任何域！", , "独孤九剑")
+            Else
+                Dim s1 As String = InputBox("输入要替换的链接域文本", "替换链接域")
+                Dim s2 As String = InputBox("输入替换后的链接域文本", "替换链接域")
+                Dim myField As Word.Field
+                For Each myField In .ActiveDocument.Fields
+                    ' Replace leaves the code as it is when the text to replace is empty.
+                    myField.Code.Text = Replace(myField.Code.Text, s1, s2)
                     myField.Update()
                 Next
                 MsgBox("操作成功！", , "独孤九剑")

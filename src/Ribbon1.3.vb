@@ -421,6 +421,27 @@ l0:
         MySub.ShuaXinBiaoHao()
     End Sub
 
+    Private Sub Button74_Click(sender As Object, e As RibbonControlEventArgs) Handles Button74.Click
+        Dim wdapp_ As Word.Application = Globals.ThisAddIn.Application
+        On Error Resume Next
+        Dim arr As Object(,)
+        ReDim arr(20, 4)
+        MySub.XuHaoShuJuKu(arr)
+        Dim wdpara_ As Word.Paragraph
+        For Each wdpara_ In wdapp_.ActiveDocument.Paragraphs
+            ' Paragraph starts are compared with the marker table as ShuaXinBiaoHao does; a
+            ' paragraph without a marker keeps its outline level.
+            Dim myB As String = Left(wdpara_.Range.Text, 2)
+            Dim myC As String = Left(wdpara_.Range.Text, 3)
+            For i As Integer = 1 To 20
+                If myB = arr(i, 1) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel1 : Exit For
+                If myB = arr(i, 3) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel3 : Exit For
+                If myC = arr(i, 2) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel2 : Exit For
+                If myC = arr(i, 4) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel4 : Exit For
+            Next
+        Next
+    End Sub
+
     Private Sub Button62_Click(sender As Object, e As RibbonControlEventArgs) Handles Button62.Click
         Dim wdapp_ As Word.Application = Globals.ThisAddIn.Application
         On Error Resume Next

@@ -1,6 +1,12 @@
 Partial Class Ribbon1
     Inherits Microsoft.Office.Tools.Ribbon.RibbonBase
 
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        MyBase.New(Globals.Factory)
+        InitializeComponent()
+    End Sub
+
     <System.Diagnostics.DebuggerStepThrough()> _
    Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Ribbon1))
@@ -872,4 +878,49 @@ Partial Class Ribbon1
 
     End Sub
 
+    Friend WithEvents Tab1 As Microsoft.Office.Tools.Ribbon.RibbonTab
+    Friend WithEvents Group1 As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents Group2 As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents Group3 As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents Group4 As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents Group7 As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents Group8 As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents Group9 As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents Menu1 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Menu2 As Microsoft.Office.Tools.Ribbon.RibbonMenu
+    Friend WithEvents Button1 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button2 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button3 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button4 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button5 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button6 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button7 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button8 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button9 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button10 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button11 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button12 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button13 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button14 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button15 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button16 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button17 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button18 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button19 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button20 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button21 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button22 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button23 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button24 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button25 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button26 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button27 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button28 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button29 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button30 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button31 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button32 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button33 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button34 As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Button35 As Microsoft.Office.Tools.Ribbon.RibbonButton
 End Class

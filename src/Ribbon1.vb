@@ -141,12 +141,12 @@ Partial Public Class Ribbon1
         ' paragraph.
         wordApp.Selection.TypeParagraph()
         With doc
-            .Tables.Add(wordApp.Selection.Range, x, y, WdDefaultTableBehavior.wdWord9TableBehavior, WdAutoFitBehavior.wdAutoFitFixed)
+            Dim tbl As Table = .Tables.Add(wordApp.Selection.Range, x, y, WdDefaultTableBehavior.wdWord9TableBehavior, WdAutoFitBehavior.wdAutoFitFixed)
             For i = 1 To x
                 For j = 1 To y
                     ' Fills cell (i, j) with i*j*10000; for example, row 3, column 4 gets 120000.
                     ' The Long is converted to text on assignment.
-                    .Tables(1).Cell(i, j).Range.Text = i * j * 10000
+                    tbl.Cell(i, j).Range.Text = i * j * 10000
                 Next
             Next
             .Range(0, 0).Select()
