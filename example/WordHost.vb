@@ -14,9 +14,9 @@ Public Module WordHost
             i += 1
         End While
         Dim ribbon = Start(app)
-        Dim tab = ribbon.Tabs(0)
+        Dim tab = ribbon.Tabs(0), all = Controls(ribbon)
         Console.WriteLine("Ribbon {0} loaded: tab {1}, groups {2}; {3} controls, {4} images.", ribbon.Name, tab.Label,
-            String.Join(" ", tab.Groups.Select(Function(g) g.Label)), Controls(ribbon).Count, Controls(ribbon).Where(Function(c) c.Image IsNot Nothing).Count)
+            String.Join(" ", tab.Groups.Select(Function(g) g.Label)), all.Count, all.Where(Function(c) c.Image IsNot Nothing).Count)
         While i < args.Length
             If args(i) = "--select" Then
                 app.Selection.SetRange(CInt(args(i + 1)), CInt(args(i + 2)))

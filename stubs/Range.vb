@@ -64,8 +64,8 @@ Namespace Microsoft.Office.Interop.Word
                     Dim r = InTable().Range
                     SetRange(r.Start, r.End)
                 Case WdUnits.wdCell
-                    Dim t = InTable(), k = t.CellIndex(Start)
-                    SetRange(t.Span(k, k).Start, t.Span(k, k).End - 2)
+                    Dim t = InTable(), r = t.CellText(t.CellIndex(Start))
+                    SetRange(r.Start, r.End)
             End Select
             Return [End] - Start - before
         End Function
@@ -119,7 +119,8 @@ Namespace Microsoft.Office.Interop.Word
 
         Public ReadOnly Property Tables As Tables
             Get
-                Return New Tables(Story.Doc, If(TableAt() Is Nothing, {}, {TableAt()}))
+                Dim t = TableAt()
+                Return New Tables(Story.Doc, If(t Is Nothing, {}, {t}))
             End Get
         End Property
 
@@ -201,8 +202,7 @@ Namespace Microsoft.Office.Interop.Word
 
         ''' <summary>To the end of the paragraph, before its mark.</summary>
         Public Sub EndKey(Optional Unit As Object = Nothing)
-            Dim e = Story.Paragraphs(Start, Start)(0)(1)
-            Dim p = If(Story.Text(e - 1) = Story.CellEnd, e - 2, e - 1)
+            Dim p = Story.MarkOf(Story.Paragraphs(Start, Start)(0)(1))
             SetRange(p, p)
         End Sub
 
@@ -218,7 +218,7 @@ Namespace Microsoft.Office.Interop.Word
         Public Sub SelectColumn()
             Dim t = TableAt(), c = t.CellIndex(Start) Mod (t.ColCount + 1)
             Dim last = (t.RowCount - 1) * (t.ColCount + 1) + c
-            SetRange(t.Span(c, c).Start, t.Span(last, last).End - 2)
+            SetRange(t.CellText(c).Start, t.CellText(last).End)
         End Sub
 
         Public ReadOnly Property PageSetup As PageSetup

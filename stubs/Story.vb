@@ -66,7 +66,7 @@ Namespace Microsoft.Office.Interop.Word
             Fmts.RemoveRange(a, b - a)
             Fmts.InsertRange(a, added)
             Live.RemoveAll(Function(w) Not w.IsAlive)
-            For Each w In Live.ToArray()
+            For Each w In Live
                 Dim r = TryCast(w.Target, Range)
                 If r Is Nothing Then Continue For
                 r.Start = Moved(r.Start, a, b, s.Length)
@@ -98,7 +98,12 @@ Namespace Microsoft.Office.Interop.Word
 
         ''' <summary>The formats of the paragraphs that [a, b) touches, kept on their marks.</summary>
         Friend Function ParaFmts(a As Integer, b As Integer) As List(Of ParaFmt)
-            Return Paragraphs(a, b).Select(Function(p) Fmts(If(Text(p(1) - 1) = CellEnd, p(1) - 2, p(1) - 1)).Para).ToList()
+            Return Paragraphs(a, b).Select(Function(p) Fmts(MarkOf(p(1))).Para).ToList()
+        End Function
+
+        ''' <summary>Where the mark of the paragraph ending at e stands (a cell mark's ChrW(13)).</summary>
+        Friend Function MarkOf(e As Integer) As Integer
+            Return If(Text(e - 1) = CellEnd, e - 2, e - 1)
         End Function
 
         ''' <summary>The setup of the section that holds position p.</summary>

@@ -73,10 +73,14 @@ Namespace Microsoft.Office.Interop.Word
         End Property
 
         Public Function Cell(Row As Integer, Column As Integer) As Cell
-            Dim k = (Row - 1) * (ColCount + 1) + Column - 1
+            Return New Cell(CellText((Row - 1) * (ColCount + 1) + Column - 1))
+        End Function
+
+        ''' <summary>Cell k's text, without its mark.</summary>
+        Friend Function CellText(k As Integer) As Range
             Dim r = Span(k, k)
             r.End -= 2
-            Return New Cell(r)
+            Return r
         End Function
 
         Public Sub [Select]()
