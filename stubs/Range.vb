@@ -30,7 +30,7 @@ Namespace Microsoft.Office.Interop.Word
             [End] = Start + value.Length
         End Sub
 
-        Public Sub SetRange(Start As Integer, [End] As Integer)
+        Public Overridable Sub SetRange(Start As Integer, [End] As Integer)
             Me.Start = Math.Max(0, Math.Min(Start, Story.Text.Length))
             Me.End = Math.Max(Me.Start, Math.Min([End], Story.Text.Length))
         End Sub
@@ -145,6 +145,15 @@ Namespace Microsoft.Office.Interop.Word
 
         Friend Sub New(story As Story)
             MyBase.New(story, 0, 0)
+        End Sub
+
+        ''' <summary>Word keeps a field whole: a span over one of its two marks widens over the field, inner fields first.</summary>
+        Public Overrides Sub SetRange(Start As Integer, [End] As Integer)
+            MyBase.SetRange(Start, [End])
+            For Each f In New Fields(Story, 0, Story.Text.Length).Reverse()
+                Dim a = f.Whole.Start, e = f.Whole.End - 1
+                If (Me.Start <= a AndAlso a < Me.End) Xor (Me.Start <= e AndAlso e < Me.End) Then MyBase.SetRange(Math.Min(Me.Start, a), Math.Max(Me.End, e + 1))
+            Next
         End Sub
 
         Public ReadOnly Property Range As Range

@@ -185,12 +185,12 @@ Namespace Microsoft.Office.Interop.Word
             Items.Sort(Function(x, y) x.Whole.Start.CompareTo(y.Whole.Start))
         End Sub
 
-        ''' <summary>An empty field in place of the range; from the selection, the caret goes inside.</summary>
+        ''' <summary>An empty field (start mark, two spaces, end mark) in place of the range; from the selection, the caret goes between the spaces.</summary>
         Public Function Add(Range As Range, Optional Type As Object = Nothing, Optional Text As Object = Nothing, Optional PreserveFormatting As Object = Nothing) As Field
             Dim sel = Story.Doc.Selection
             Dim fromSelection = Range.Story Is sel.Story AndAlso Range.Start = sel.Start AndAlso Range.End = sel.End
-            Range.Text = ChrW(19) & CStr(If(Text, "")) & ChrW(21)
-            If fromSelection Then sel.SetRange(Range.End - 1, Range.End - 1)
+            Range.Text = ChrW(19) & " " & CStr(If(Text, "")) & " " & ChrW(21)
+            If fromSelection Then sel.SetRange(Range.End - 2, Range.End - 2)
             Return New Field(Range.Story, Range.Start, Range.End)
         End Function
 

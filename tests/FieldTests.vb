@@ -13,13 +13,13 @@ Public Class FieldTests
 
     <Fact>
     Public Sub NumberingFieldsTypeTheirCodesAndCopyThem()
-        For Each level In {("一级编号域", "{AUTONUM list1 \n \* CHINESENUM3}、"), ("二级编号域", "（{AUTONUM list2 \s 1 \* CHINESENUM3}）"),
-                           ("三级编号域", "  {AUTONUM list3 \s 2 \* Arabic}、"), ("四级编号域", "（{AUTONUM list4 \s 3 \* Arabic}）"), ("五级编号域", " {AUTONUM list5 \s 4 \* GB3}")}
+        For Each level In {("一级编号域", "{ AUTONUM list1 \n \* CHINESENUM3 }、"), ("二级编号域", "（{ AUTONUM list2 \s 1 \* CHINESENUM3 }）"),
+                           ("三级编号域", "  { AUTONUM list3 \s 2 \* Arabic }、"), ("四级编号域", "（{ AUTONUM list4 \s 3 \* Arabic }）"), ("五级编号域", " { AUTONUM list5 \s 4 \* GB3 }")}
             Dim d = Open("", "乙")
             Click(level.Item1, 0)
             Assert.Equal({level.Item2, "乙"}, Paragraphs().Select(AddressOf Shown))
             Assert.Equal(1, d.Fields.Count)
-            Assert.StartsWith(level.Item2, Shown(App.Clipboard))
+            Assert.Equal(level.Item2, Shown(App.Clipboard))
             Assert.True(App.ScreenUpdating)
         Next
     End Sub
@@ -28,11 +28,11 @@ Public Class FieldTests
     Public Sub SequenceFieldIsCopiedAndPastedElsewhere()
         Dim d = Open("", "乙")
         Click("连续编号域", 0)
-        Assert.Equal("seq list \n", d.Fields(1).Code.Text)
-        Dim copied = App.Clipboard
-        Assert.StartsWith("seq list \n", copied)
+        Assert.Equal(" seq list \n ", d.Fields(1).Code.Text)
+        Assert.Equal("{ seq list \n }", Shown(App.Clipboard))
         Click("粘贴链接域", d.Content.End - 1)
-        Assert.EndsWith("乙" & copied & vbCr, d.Content.Text)
+        Assert.Equal(2, d.Fields.Count)
+        Assert.Equal({"{ seq list \n }", "乙{ seq list \n }"}, Paragraphs().Select(AddressOf Shown))
     End Sub
 
     <Fact>
