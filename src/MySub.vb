@@ -201,14 +201,14 @@ Module MySub
                         If myB = "H3" Then C3.Add(lsjhdl, 2)
                         If myB = "H4" Then C4.Add(lsjhdl, 2)
                     Else
-                        ' Only two-character markers (levels 1 and 3) and three-character ones
-                        ' (levels 2 and 4) can match; the stored length is how many characters get
+                        ' A paragraph matches a marker it starts with, whatever the marker's length
+                        ' (一、 and 十一、 alike); the stored length is how many characters get
                         ' replaced.
                         For i As Integer = 1 To 20
-                            If myB = arr(i, 1) Then C1.Add(lsjhdl, 2) : Exit For
-                            If myB = arr(i, 3) Then C3.Add(lsjhdl, 2) : Exit For
-                            If myC = arr(i, 2) Then C2.Add(lsjhdl, 3) : Exit For
-                            If myC = arr(i, 4) Then C4.Add(lsjhdl, 3) : Exit For
+                            If Left(objPara.Range.Text, Len(arr(i, 1))) = arr(i, 1) Then C1.Add(lsjhdl, Len(arr(i, 1))) : Exit For
+                            If Left(objPara.Range.Text, Len(arr(i, 3))) = arr(i, 3) Then C3.Add(lsjhdl, Len(arr(i, 3))) : Exit For
+                            If Left(objPara.Range.Text, Len(arr(i, 2))) = arr(i, 2) Then C2.Add(lsjhdl, Len(arr(i, 2))) : Exit For
+                            If Left(objPara.Range.Text, Len(arr(i, 4))) = arr(i, 4) Then C4.Add(lsjhdl, Len(arr(i, 4))) : Exit For
                         Next
                     End If
                 Next

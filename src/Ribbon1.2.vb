@@ -109,6 +109,9 @@ Abcd:
                     zishu2 = zishu2 + Rng.Text.Length       '累计替换之后的字符长度
                 End If
                 s = Rng.End + 1
+                ' A search range that starts at or past the end would be empty, and Word searches
+                ' an empty range on to the end of the document.
+                If s >= e2 + zishu2 - zishu1 Then Exit Do
                 GoTo Loop1
             Loop
         End With
@@ -174,8 +177,9 @@ Abcd:
             Sel.ParagraphFormat.FirstLineIndent = 0
             QieHuanSuoJinMoShi = False
         Else
-            Sel.ParagraphFormat.CharacterUnitFirstLineIndent = 2
+            ' The point indent first: setting it clears the character-unit one.
             Sel.ParagraphFormat.FirstLineIndent = 2
+            Sel.ParagraphFormat.CharacterUnitFirstLineIndent = 2
             QieHuanSuoJinMoShi = True
         End If
     End Sub

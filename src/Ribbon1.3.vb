@@ -24,7 +24,7 @@ Partial Public Class Ribbon1
         On Error Resume Next
         wdapp_.Documents.Add()
         Dim wdkeybinds_ As Word.KeyBindings = wdapp_.KeyBindings
-        Dim j_ As Byte = wdkeybinds_.Count
+        Dim j_ As Long = wdkeybinds_.Count
         Dim wdselection_ As Word.Selection = wdapp_.Selection
         Dim key_, com_ As String
         Dim ii_ As Long
@@ -166,8 +166,9 @@ l0:
                 Dim wdfields_ As Word.Fields = wddoc_.Fields
                 Dim i_ As Long = wdfields_.Count
                 Dim wdfield_ As Word.Field
-                For Each wdfield_ In wdfields_
-                    wdfield_.Unlink()
+                ' From the last field back, as each unlinked field leaves the collection.
+                For ii_ As Long = i_ To 1 Step -1
+                    wdfields_.Item(ii_).Unlink()
                 Next
                 MsgBox("操作成功！", , "独孤九剑")
             End If
@@ -210,8 +211,8 @@ l0:
                 Dim wdfields_ As Word.Fields = wddoc_.Fields
                 Dim i_ As Long = wdfields_.Count
                 Dim wdfield_ As Word.Field
-                For Each wdfield_ In wdfields_
-                    wdfield_.Delete()
+                For ii_ As Long = i_ To 1 Step -1
+                    wdfields_.Item(ii_).Delete()
                 Next
                 MsgBox("操作成功！", , "独孤九剑")
             End If
@@ -431,13 +432,11 @@ l0:
         For Each wdpara_ In wdapp_.ActiveDocument.Paragraphs
             ' Paragraph starts are compared with the marker table as ShuaXinBiaoHao does; a
             ' paragraph without a marker keeps its outline level.
-            Dim myB As String = Left(wdpara_.Range.Text, 2)
-            Dim myC As String = Left(wdpara_.Range.Text, 3)
             For i As Integer = 1 To 20
-                If myB = arr(i, 1) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel1 : Exit For
-                If myB = arr(i, 3) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel3 : Exit For
-                If myC = arr(i, 2) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel2 : Exit For
-                If myC = arr(i, 4) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel4 : Exit For
+                If Left(wdpara_.Range.Text, Len(arr(i, 1))) = arr(i, 1) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel1 : Exit For
+                If Left(wdpara_.Range.Text, Len(arr(i, 3))) = arr(i, 3) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel3 : Exit For
+                If Left(wdpara_.Range.Text, Len(arr(i, 2))) = arr(i, 2) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel2 : Exit For
+                If Left(wdpara_.Range.Text, Len(arr(i, 4))) = arr(i, 4) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel4 : Exit For
             Next
         Next
     End Sub

@@ -23,6 +23,8 @@ Partial Public Class Ribbon1
             Dim sShuQianM As String, sShuQianMtrue As String
             Dim i As Long, vBM As Word.Bookmarks
             vBM = .ActiveDocument.Bookmarks   '定义解决方案所有的书签
+            ' With no document there are no bookmarks; every call below would fail and loop.
+            If vBM Is Nothing Then Exit Sub
             ShuQianZongShu = vBM.Count
             sShuQianM = .Selection.Range.Text    '所选内容即首个书签
             i = 1
@@ -36,17 +38,19 @@ Loop1:      If sShuQianM = "" Then sShuQianM = "书签"
             End While
             vBM.Add(sShuQianMtrue, .Selection.Range)
             If Err.Number <> 0 Then
+                Dim sJiuM As String = sShuQianM
                 ' Leading digits are stripped one at a time; otherwise QFH drops all but digits,
-                ' letters and Chinese.
+                ' letters and Chinese, and the name is cut to Word's 40 characters. A name that
+                ' cleaning leaves as it was would fail again, so it is not retried.
                 If IsNumeric(Left(sShuQianM, 1)) Then
                     Do While IsNumeric(Left(sShuQianM, 1))
                         sShuQianM = Mid(sShuQianM, 2, Len(sShuQianM))
                     Loop
                 Else
-                    sShuQianM = QFH(sShuQianM)
+                    sShuQianM = Left(QFH(sShuQianM), 40)
                 End If
                 Err.Clear()
-                GoTo Loop1
+                If sShuQianM <> sJiuM Then GoTo Loop1
             End If
             vBM.DefaultSorting = Word.WdBookmarkSortBy.wdSortByLocation
             vBM.ShowHidden = False

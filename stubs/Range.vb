@@ -343,12 +343,16 @@ Namespace Microsoft.Office.Interop.Word
             Return R.Story.ParaFmts(R.Start, R.End)
         End Function
 
+        ''' <summary>In points; setting it clears CharacterUnitFirstLineIndent, as in Word.</summary>
         Public Property FirstLineIndent As Single
             Get
                 Return Fmts()(0).FirstLineIndent
             End Get
             Set(value As Single)
-                Fmts().ForEach(Sub(f) f.FirstLineIndent = value)
+                For Each f In Fmts()
+                    f.FirstLineIndent = value
+                    f.CharacterUnitFirstLineIndent = 0
+                Next
             End Set
         End Property
 

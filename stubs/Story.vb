@@ -119,7 +119,7 @@ Namespace Microsoft.Office.Interop.Word
         End Function
     End Class
 
-    ''' <summary>Count, Item from 1, and For Each over a copy.</summary>
+    ''' <summary>Count, Item from 1, and For Each over a copy (Fields: live, by index).</summary>
     Public Class WordCollection(Of T)
         Implements IEnumerable(Of T)
         Friend ReadOnly Items As New List(Of T)
@@ -128,19 +128,19 @@ Namespace Microsoft.Office.Interop.Word
             If items IsNot Nothing Then Me.Items.AddRange(items)
         End Sub
 
-        Public ReadOnly Property Count As Integer
+        Public Overridable ReadOnly Property Count As Integer
             Get
                 Return Items.Count
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(Index As Integer) As T
+        Default Public Overridable ReadOnly Property Item(Index As Integer) As T
             Get
                 Return Items(Index - 1)
             End Get
         End Property
 
-        Public Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
+        Public Overridable Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
             Return Items.ToList().GetEnumerator()
         End Function
 

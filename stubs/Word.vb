@@ -167,23 +167,56 @@ Namespace Microsoft.Office.Interop.Word
         End Sub
     End Class
 
-    ''' <summary>The fields that start in a span: each is ChrW(19) code [ChrW(20) result] ChrW(21).</summary>
+    ''' <summary>
+    ''' The fields that start in a (live) span: each is ChrW(19) code [ChrW(20) result] ChrW(21).
+    ''' Count, Item and For Each read the story afresh, as Word's: a field unlinked or deleted in a
+    ''' For Each moves the next one into its place, and the loop passes it over.
+    ''' </summary>
     Public Class Fields
         Inherits WordCollection(Of Field)
         Private ReadOnly Story As Story
+        Private ReadOnly Span As Range
 
         Friend Sub New(story As Story, a As Integer, b As Integer)
             Me.Story = story
+            Span = New Range(story, a, b)
+            Refresh()
+        End Sub
+
+        Private Sub Refresh()
+            Items.Clear()
             Dim open As New Stack(Of Integer)
-            For i = 0 To story.Text.Length - 1
-                If story.Text(i) = ChrW(19) Then open.Push(i)
-                If story.Text(i) = ChrW(21) AndAlso open.Count > 0 Then
+            For i = 0 To Story.Text.Length - 1
+                If Story.Text(i) = ChrW(19) Then open.Push(i)
+                If Story.Text(i) = ChrW(21) AndAlso open.Count > 0 Then
                     Dim s = open.Pop()
-                    If s >= a AndAlso s < b Then Items.Add(New Field(story, s, i + 1))
+                    If s >= Span.Start AndAlso s < Span.End Then Items.Add(New Field(Story, s, i + 1))
                 End If
             Next
             Items.Sort(Function(x, y) x.Whole.Start.CompareTo(y.Whole.Start))
         End Sub
+
+        Public Overrides ReadOnly Property Count As Integer
+            Get
+                Refresh()
+                Return Items.Count
+            End Get
+        End Property
+
+        Default Public Overrides ReadOnly Property Item(Index As Integer) As Field
+            Get
+                Refresh()
+                Return Items(Index - 1)
+            End Get
+        End Property
+
+        Public Overrides Iterator Function GetEnumerator() As IEnumerator(Of Field)
+            Dim i = 1
+            While i <= Count
+                Yield Item(i)
+                i += 1
+            End While
+        End Function
 
         ''' <summary>An empty field (start mark, two spaces, end mark) in place of the range; from the selection, the caret goes between the spaces.</summary>
         Public Function Add(Range As Range, Optional Type As Object = Nothing, Optional Text As Object = Nothing, Optional PreserveFormatting As Object = Nothing) As Field
@@ -250,9 +283,9 @@ Namespace Microsoft.Office.Interop.Word
             Return Items.Any(Function(b) String.Equals(b.Name, Name, StringComparison.OrdinalIgnoreCase))
         End Function
 
-        ''' <summary>A name starts with a letter and holds only letters, digits and underscores.</summary>
+        ''' <summary>A name starts with a letter, holds only letters, digits and underscores, and has at most 40 characters.</summary>
         Public Function Add(Name As String, Optional Range As Object = Nothing) As Bookmark
-            If Not Regex.IsMatch(If(Name, ""), "^\p{L}[\p{L}\p{Nd}_]*$") Then Throw New ArgumentException("Bad bookmark name: " & Name)
+            If Not Regex.IsMatch(If(Name, ""), "^\p{L}[\p{L}\p{Nd}_]{0,39}$") Then Throw New ArgumentException("Bad bookmark name: " & Name)
             Items.RemoveAll(Function(b) String.Equals(b.Name, Name, StringComparison.OrdinalIgnoreCase))
             Dim r = DirectCast(Range, Range)
             Dim bm As New Bookmark(Name, New Range(r.Story, r.Start, r.End))

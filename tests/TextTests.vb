@@ -50,6 +50,12 @@ Public Class TextTests
         Click("添加书签", 1)
         Assert.Equal({"标题", "标题1", "年报告", "第1章总则", "书签"}, d.Bookmarks.Select(Function(b) b.Name))
         Assert.Equal({3, 10}, {d.Bookmarks(3).Range.Start, d.Bookmarks(3).Range.End})
+        ' A name over Word's 40 characters is cut to them; with no document the click returns.
+        d = Open(New String("甲"c, 45))
+        Assert.True(Task.Run(Sub() Click("添加书签", 0, 45)).Wait(10000))
+        Assert.Equal(New String("甲"c, 40), d.Bookmarks.Single().Name)
+        d.Close()
+        Assert.True(Task.Run(Sub() Click("添加书签")).Wait(10000))
     End Sub
 
     <Fact>
@@ -100,9 +106,9 @@ Public Class TextTests
 
     <Fact>
     Public Sub RefreshRenumbersAndRestartsDeeperLevels()
-        Open("一、甲", "（一）乙", "三、丙", "（五）丁", "正文")
+        Open("一、甲", "（一）乙", "三、丙", "（五）丁", "正文", "十一、戊", "（十一）己", "11、庚", "（11）辛")
         Click("刷新编号")
-        Assert.Equal({"一、甲", "（一）乙", "二、丙", "（一）丁", "正文"}, Paragraphs())
+        Assert.Equal({"一、甲", "（一）乙", "二、丙", "（一）丁", "正文", "三、戊", "（一）己", "1、庚", "（1）辛"}, Paragraphs())
     End Sub
 
     <Fact>
@@ -124,9 +130,9 @@ Public Class TextTests
 
     <Fact>
     Public Sub HeadingLevelsFollowTheMarkers()
-        Dim d = Open("一、甲", "正文", "（一）乙", "1、丙", "（1）丁")
+        Dim d = Open("一、甲", "正文", "（一）乙", "1、丙", "（1）丁", "十一、戊", "（11）己")
         Click("识别级次")
-        Assert.Equal({WdOutlineLevel.wdOutlineLevel1, WdOutlineLevel.wdOutlineLevelBodyText, WdOutlineLevel.wdOutlineLevel2, WdOutlineLevel.wdOutlineLevel3, WdOutlineLevel.wdOutlineLevel4}, d.Paragraphs.Select(Function(p) p.OutlineLevel).ToArray())
+        Assert.Equal({WdOutlineLevel.wdOutlineLevel1, WdOutlineLevel.wdOutlineLevelBodyText, WdOutlineLevel.wdOutlineLevel2, WdOutlineLevel.wdOutlineLevel3, WdOutlineLevel.wdOutlineLevel4, WdOutlineLevel.wdOutlineLevel1, WdOutlineLevel.wdOutlineLevel4}, d.Paragraphs.Select(Function(p) p.OutlineLevel).ToArray())
     End Sub
 
     <Fact>
