@@ -204,11 +204,12 @@ Module MySub
                         ' A paragraph matches a marker it starts with, whatever the marker's length
                         ' (一、 and 十一、 alike); the stored length is how many characters get
                         ' replaced.
+                        Dim myText As String = objPara.Range.Text
                         For i As Integer = 1 To 20
-                            If Left(objPara.Range.Text, Len(arr(i, 1))) = arr(i, 1) Then C1.Add(lsjhdl, Len(arr(i, 1))) : Exit For
-                            If Left(objPara.Range.Text, Len(arr(i, 3))) = arr(i, 3) Then C3.Add(lsjhdl, Len(arr(i, 3))) : Exit For
-                            If Left(objPara.Range.Text, Len(arr(i, 2))) = arr(i, 2) Then C2.Add(lsjhdl, Len(arr(i, 2))) : Exit For
-                            If Left(objPara.Range.Text, Len(arr(i, 4))) = arr(i, 4) Then C4.Add(lsjhdl, Len(arr(i, 4))) : Exit For
+                            If Left(myText, Len(arr(i, 1))) = arr(i, 1) Then C1.Add(lsjhdl, Len(arr(i, 1))) : Exit For
+                            If Left(myText, Len(arr(i, 3))) = arr(i, 3) Then C3.Add(lsjhdl, Len(arr(i, 3))) : Exit For
+                            If Left(myText, Len(arr(i, 2))) = arr(i, 2) Then C2.Add(lsjhdl, Len(arr(i, 2))) : Exit For
+                            If Left(myText, Len(arr(i, 4))) = arr(i, 4) Then C4.Add(lsjhdl, Len(arr(i, 4))) : Exit For
                         Next
                     End If
                 Next

@@ -432,11 +432,12 @@ l0:
         For Each wdpara_ In wdapp_.ActiveDocument.Paragraphs
             ' Paragraph starts are compared with the marker table as ShuaXinBiaoHao does; a
             ' paragraph without a marker keeps its outline level.
+            Dim text_ As String = wdpara_.Range.Text
             For i As Integer = 1 To 20
-                If Left(wdpara_.Range.Text, Len(arr(i, 1))) = arr(i, 1) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel1 : Exit For
-                If Left(wdpara_.Range.Text, Len(arr(i, 3))) = arr(i, 3) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel3 : Exit For
-                If Left(wdpara_.Range.Text, Len(arr(i, 2))) = arr(i, 2) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel2 : Exit For
-                If Left(wdpara_.Range.Text, Len(arr(i, 4))) = arr(i, 4) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel4 : Exit For
+                If Left(text_, Len(arr(i, 1))) = arr(i, 1) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel1 : Exit For
+                If Left(text_, Len(arr(i, 3))) = arr(i, 3) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel3 : Exit For
+                If Left(text_, Len(arr(i, 2))) = arr(i, 2) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel2 : Exit For
+                If Left(text_, Len(arr(i, 4))) = arr(i, 4) Then wdpara_.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel4 : Exit For
             Next
         Next
     End Sub

@@ -210,11 +210,14 @@ Namespace Microsoft.Office.Interop.Word
             End Get
         End Property
 
+        ''' <summary>The story is read once a step.</summary>
         Public Overrides Iterator Function GetEnumerator() As IEnumerator(Of Field)
-            Dim i = 1
-            While i <= Count
-                Yield Item(i)
+            Dim i = 0
+            Refresh()
+            While i < Items.Count
+                Yield Items(i)
                 i += 1
+                Refresh()
             End While
         End Function
 
