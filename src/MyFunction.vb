@@ -5,69 +5,49 @@ Module MyFunction 'My函数
     ''' </summary>
     Public Function QSZ(ByVal 字符串 As String) As String '去掉文本中的数字
         On Error Resume Next
-        Dim Tmpstr
-        Tmpstr = New Regex("[0-9]+", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)
-        QSZ = Tmpstr  '返回新的字符串
+        QSZ = New Regex("[0-9]+", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)  '返回新的字符串
     End Function
     Public Function LSZ(ByVal 字符串 As String) As String '返回文本的数字
         On Error Resume Next
-        Dim Tmpstr
-        Tmpstr = New Regex("[^0-9]+", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)
-        LSZ = Tmpstr  '返回新的字符串
+        LSZ = New Regex("[^0-9]+", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)  '返回新的字符串
     End Function
     Public Function QZM(ByVal 字符串 As String) As String '去掉文本中的字母
         On Error Resume Next
-        Dim Tmpstr
         ' IgnoreCase makes [A-Z] match a-z too, so both cases are removed.
-        Tmpstr = New Regex("[A-Z]+", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)
-        QZM = Tmpstr  '返回新的字符串
+        QZM = New Regex("[A-Z]+", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)  '返回新的字符串
     End Function
     Public Function LZM(ByVal 字符串 As String) As String '返回文本中的字母
         On Error Resume Next
-        On Error Resume Next
-        Dim Tmpstr
-        Tmpstr = New Regex("[^A-Z]+", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)
-        LZM = Tmpstr  '返回新的字符串
+        LZM = New Regex("[^A-Z]+", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)  '返回新的字符串
     End Function
     Public Function QZW(ByVal 字符串 As String) As String '去掉文本中的汉字
         On Error Resume Next
-        Dim Tmpstr
         ' Only U+4E00 to U+9FA5 count as Chinese; punctuation such as 、 and （ lies outside it.
-        Tmpstr = New Regex("[\u4E00-\u9FA5]", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)
-        QZW = Tmpstr   '返回新的字符串
+        QZW = New Regex("[\u4E00-\u9FA5]", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)   '返回新的字符串
     End Function
     Public Function LZW(ByVal 字符串 As String) As String '返回文本中的汉字
         On Error Resume Next
-        Dim Tmpstr
-        Tmpstr = New Regex("[^\u4E00-\u9FA5]", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)
-        LZW = Tmpstr   '返回新的字符串
+        LZW = New Regex("[^\u4E00-\u9FA5]", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)   '返回新的字符串
     End Function
     Public Function QFH(ByVal 字符串 As String) As String '<删掉符号>为英文状态下的符号
         On Error Resume Next
-        Dim Tmpstr
         ' Keeps digits, Latin letters and Chinese; spaces and all punctuation, fullwidth included,
         ' are removed.
-        Tmpstr = New Regex("[^0-9A-Z\u4E00-\u9FA5]", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)
-        QFH = Tmpstr   '返回新的字符串
+        QFH = New Regex("[^0-9A-Z\u4E00-\u9FA5]", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)   '返回新的字符串
     End Function
     Public Function LFH(ByVal 字符串 As String) As String '<留下符号>为英文状态下的符号
         On Error Resume Next
-        Dim Tmpstr
-        Tmpstr = New Regex("[0-9A-Z\u4E00-\u9FA5]", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)
-        LFH = Tmpstr   '返回新的字符串
+        LFH = New Regex("[0-9A-Z\u4E00-\u9FA5]", RegexOptions.IgnoreCase).Replace(字符串, String.Empty)   '返回新的字符串
     End Function
     Public Function ChineseBiaoZhunDate(sDate As String) '标准格式：2017年10月8日
-        Dim sYeardaxie As String
         Dim vDate As Date
         ' Dotted dates such as 2017.10.8 reach CDate in slash form; input CDate cannot parse
         ' throws, as there is no error handler.
         sDate = Replace(sDate, ".", "/")
         vDate = CDate(sDate)
-        sYeardaxie = vDate.Year & "年" & vDate.Month & "月" & vDate.Day & "日"
-        ChineseBiaoZhunDate = sYeardaxie
+        ChineseBiaoZhunDate = vDate.Year & "年" & vDate.Month & "月" & vDate.Day & "日"
     End Function
     Public Function ChineseDaXieDate(sDate As String) '(大写日期) '附加：标准格式：二〇一七年十月八日
-        Dim sYeardaxie As String
         Dim vDate As Date
         sDate = Replace(sDate, ".", "/")
         vDate = CDate(sDate)
@@ -92,8 +72,7 @@ Module MyFunction 'My函数
         For i = 10 To 1 Step -1
             sDay = Replace(sDay, CStr(i), CStr(arr(i)))
         Next
-        sYeardaxie = sYear & "年" & sMonth & "月" & sDay & "日"
-        ChineseDaXieDate = sYeardaxie
+        ChineseDaXieDate = sYear & "年" & sMonth & "月" & sDay & "日"
     End Function
     Public Function ChineseShuZi(ByVal num) As String '专门用于书签名称数字转换汉字
         Dim sChinese As String

@@ -165,9 +165,7 @@ Module MySub
             w = .ActiveDocument
             With w
                 Dim objPara As Word.Paragraph
-                Dim lngNo As Long
                 Dim onePos As Long  '每个段落的起始位置
-                lngNo = .Paragraphs.Count
                 lsjhdl = 0
                 For Each objPara In .Paragraphs
                     lsjhdl = lsjhdl + 1

@@ -165,7 +165,6 @@ l0:
                 Dim wddoc_ As Word.Document = wdapp_.ActiveDocument
                 Dim wdfields_ As Word.Fields = wddoc_.Fields
                 Dim i_ As Long = wdfields_.Count
-                Dim wdfield_ As Word.Field
                 ' From the last field back, as each unlinked field leaves the collection.
                 For ii_ As Long = i_ To 1 Step -1
                     wdfields_.Item(ii_).Unlink()
@@ -210,7 +209,6 @@ l0:
                 Dim wddoc_ As Word.Document = wdapp_.ActiveDocument
                 Dim wdfields_ As Word.Fields = wddoc_.Fields
                 Dim i_ As Long = wdfields_.Count
-                Dim wdfield_ As Word.Field
                 For ii_ As Long = i_ To 1 Step -1
                     wdfields_.Item(ii_).Delete()
                 Next
