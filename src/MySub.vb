@@ -154,7 +154,7 @@ Module MySub
     Sub ShuaXinBiaoHao()
         With Globals.ThisAddIn.Application
             On Error Resume Next
-            Dim arr As Object(,), lsjhdl As Long
+            Dim arr As Object(,), paraNo As Long
             ReDim arr(20, 4)
             XuHaoShuJuKu(arr)
             Dim C1 As New System.Collections.Generic.Dictionary(Of Long, Byte) '12注11 一级标题
@@ -166,22 +166,22 @@ Module MySub
             With w
                 Dim objPara As Word.Paragraph
                 Dim onePos As Long  '每个段落的起始位置
-                lsjhdl = 0
+                paraNo = 0
                 For Each objPara In .Paragraphs
-                    lsjhdl = lsjhdl + 1
+                    paraNo = paraNo + 1
                     ' Paragraphs whose first field is a TOC, hyperlink or PAGEREF are skipped so
                     ' contents entries keep their text.
                     If objPara.Range.Fields.Count > 0 Then
-                        Dim sFildCode As String
+                        Dim sFieldCode As String
                         Dim isToc As Boolean
-                        sFildCode = objPara.Range.Fields(1).Code.Text
-                        If sFildCode Like "*Toc*" Then
+                        sFieldCode = objPara.Range.Fields(1).Code.Text
+                        If sFieldCode Like "*Toc*" Then
                             Continue For
-                        ElseIf sFildCode Like "*HYPERLINK*" Then
+                        ElseIf sFieldCode Like "*HYPERLINK*" Then
                             Continue For
-                        ElseIf sFildCode Like "*PAGEREF*" Then
+                        ElseIf sFieldCode Like "*PAGEREF*" Then
                             Continue For
-                        ElseIf sFildCode Like "*TOC*" And isToc = False Then
+                        ElseIf sFieldCode Like "*TOC*" And isToc = False Then
                             isToc = True
                             Continue For   '目录字段盒域
                         End If
@@ -194,55 +194,55 @@ Module MySub
                     ' The H1 to H4 placeholders are two characters and get replaced by the marker
                     ' of that level.
                     If myA = "H" Then '标题加入各级标题
-                        If myB = "H1" Then C1.Add(lsjhdl, 2)
-                        If myB = "H2" Then C2.Add(lsjhdl, 2)
-                        If myB = "H3" Then C3.Add(lsjhdl, 2)
-                        If myB = "H4" Then C4.Add(lsjhdl, 2)
+                        If myB = "H1" Then C1.Add(paraNo, 2)
+                        If myB = "H2" Then C2.Add(paraNo, 2)
+                        If myB = "H3" Then C3.Add(paraNo, 2)
+                        If myB = "H4" Then C4.Add(paraNo, 2)
                     Else
                         ' A paragraph matches a marker it starts with, whatever the marker's length
                         ' (一、 and 十一、 alike); the stored length is how many characters get
                         ' replaced.
                         Dim myText As String = objPara.Range.Text
                         For i As Integer = 1 To 20
-                            If Left(myText, Len(arr(i, 1))) = arr(i, 1) Then C1.Add(lsjhdl, Len(arr(i, 1))) : Exit For
-                            If Left(myText, Len(arr(i, 3))) = arr(i, 3) Then C3.Add(lsjhdl, Len(arr(i, 3))) : Exit For
-                            If Left(myText, Len(arr(i, 2))) = arr(i, 2) Then C2.Add(lsjhdl, Len(arr(i, 2))) : Exit For
-                            If Left(myText, Len(arr(i, 4))) = arr(i, 4) Then C4.Add(lsjhdl, Len(arr(i, 4))) : Exit For
+                            If Left(myText, Len(arr(i, 1))) = arr(i, 1) Then C1.Add(paraNo, Len(arr(i, 1))) : Exit For
+                            If Left(myText, Len(arr(i, 3))) = arr(i, 3) Then C3.Add(paraNo, Len(arr(i, 3))) : Exit For
+                            If Left(myText, Len(arr(i, 2))) = arr(i, 2) Then C2.Add(paraNo, Len(arr(i, 2))) : Exit For
+                            If Left(myText, Len(arr(i, 4))) = arr(i, 4) Then C4.Add(paraNo, Len(arr(i, 4))) : Exit For
                         Next
                     End If
                 Next
-                Dim rg123 As Word.Range, c1No As Byte, c2No As Byte, c3No As Byte, c4No As Byte
-                For lsjhdl = 1 To .Paragraphs.Count
+                Dim rgBiaoHao As Word.Range, c1No As Byte, c2No As Byte, c3No As Byte, c4No As Byte
+                For paraNo = 1 To .Paragraphs.Count
                     ' The start is read afresh each time because earlier replacements can change
                     ' lengths; they add no paragraph marks, so indexes stay valid.
-                    onePos = w.Paragraphs(lsjhdl).Range.Start
-                    If C1.ContainsKey(lsjhdl) Then
+                    onePos = w.Paragraphs(paraNo).Range.Start
+                    If C1.ContainsKey(paraNo) Then
                         ' A heading resets all deeper counters. Example: H1, H2, H2, H1, H2 become
                         ' 一、, （一）, （二）, 二、, （一）.
                         c1No = c1No + 1
-                        rg123 = w.Range(onePos, onePos + C1.Item(lsjhdl))
-                        rg123.Text = arr(c1No, 1)
+                        rgBiaoHao = w.Range(onePos, onePos + C1.Item(paraNo))
+                        rgBiaoHao.Text = arr(c1No, 1)
                         c2No = 0
                         c3No = 0
                         c4No = 0
                     End If
-                    If C2.ContainsKey(lsjhdl) Then
+                    If C2.ContainsKey(paraNo) Then
                         c2No = c2No + 1
-                        rg123 = w.Range(onePos, onePos + C2.Item(lsjhdl))
-                        rg123.Text = arr(c2No, 2)
+                        rgBiaoHao = w.Range(onePos, onePos + C2.Item(paraNo))
+                        rgBiaoHao.Text = arr(c2No, 2)
                         c3No = 0
                         c4No = 0
                     End If
-                    If C3.ContainsKey(lsjhdl) Then
+                    If C3.ContainsKey(paraNo) Then
                         c3No = c3No + 1
-                        rg123 = w.Range(onePos, onePos + C3.Item(lsjhdl))
-                        rg123.Text = arr(c3No, 3)
+                        rgBiaoHao = w.Range(onePos, onePos + C3.Item(paraNo))
+                        rgBiaoHao.Text = arr(c3No, 3)
                         c4No = 0
                     End If
-                    If C4.ContainsKey(lsjhdl) Then
+                    If C4.ContainsKey(paraNo) Then
                         c4No = c4No + 1
-                        rg123 = w.Range(onePos, onePos + C4.Item(lsjhdl))
-                        rg123.Text = arr(c4No, 4)
+                        rgBiaoHao = w.Range(onePos, onePos + C4.Item(paraNo))
+                        rgBiaoHao.Text = arr(c4No, 4)
                     End If
                 Next
             End With
