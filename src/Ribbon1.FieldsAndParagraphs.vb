@@ -99,21 +99,21 @@ Partial Public Class Ribbon1
 
     Private Sub Button47_Click(sender As Object, e As RibbonControlEventArgs) Handles Button47.Click
         Dim wdapp_ As Word.Application = Globals.ThisAddIn.Application
-        ' Any failure while reading, converting or writing jumps to l0, so nothing further runs.
-        On Error GoTo l0
+        ' Any failure while reading, converting or writing jumps to Done, so nothing further runs.
+        On Error GoTo Done
         Dim s_ As String = wdapp_.Selection.Text
         ' The whole selection text, including a selected paragraph mark, is passed to the
         ' converter and replaced by its result.
         wdapp_.Selection.Text = MyFunction.ChineseBiaoZhunDate(s_)
-l0:
+Done:
     End Sub
 
     Private Sub Button48_Click(sender As Object, e As RibbonControlEventArgs) Handles Button48.Click
         Dim wdapp_ As Word.Application = Globals.ThisAddIn.Application
-        On Error GoTo l0
+        On Error GoTo Done
         Dim s_ As String = wdapp_.Selection.Text
         wdapp_.Selection.Text = MyFunction.ChineseDaXieDate(s_)
-l0:
+Done:
     End Sub
 
     Private Sub Button49_Click(sender As Object, e As RibbonControlEventArgs) Handles Button49.Click

@@ -39,10 +39,10 @@ DoAgain:
                 ' their digits.
                 If Not Left(Rng.Text, 1) = 0 Then
                     If Rng.Next(Word.WdUnits.wdCharacter, 1).Text = "." Then
-                        GoTo Abcd
+                        GoTo CheckNext
 Chongfu:
                         i = i + 1
-Abcd:
+CheckNext:
                         ' i counts characters past the match: for "123456.78", i=2 is "7", i=3 is
                         ' "8", and i=4 is not a digit, so the range grows by i-1=3 to "123456.78".
                         If Rng.Next(Unit:=Word.WdUnits.wdCharacter, Count:=i).Text Like "#" Then GoTo Chongfu
@@ -50,11 +50,11 @@ Abcd:
                         ' decimal is reformatted, not just the integer part.
                         Rng.SetRange(Rng.Start, Rng.End + i - 1)
                     End If
-                    Dim myText As Double
-                    myText = Rng.Text
+                    Dim myNumber As Double
+                    myNumber = Rng.Text
                     ' Rounds to two decimals and adds separators, e.g. "12345.678" becomes
                     ' "12,345.68" and "1234567" becomes "1,234,567.00".
-                    Rng.Text = Format(myText, "#,##0.00")
+                    Rng.Text = Format(myNumber, "#,##0.00")
                 End If
                 s = Rng.End + 1
                 ' The search range is rebuilt after every replacement because the text length
@@ -96,16 +96,16 @@ Loop1:
                 i = 2
                 If Not Left(Rng.Text, 1) = 0 Then
                     If Rng.Next(Word.WdUnits.wdCharacter, 1).Text = "." Then
-                        GoTo Abcd
+                        GoTo CheckNext
 Chongfu:
                         i = i + 1
-Abcd:
+CheckNext:
                         If Rng.Next(Unit:=Word.WdUnits.wdCharacter, Count:=i).Text Like "#" Then GoTo Chongfu
                         Rng.SetRange(Rng.Start, Rng.End + i - 1)
                     End If
                     zishu1 = zishu1 + Rng.Text.Length       '累计替换之前的字符长度
-                    Dim myText As Object = CDbl(Rng.Text)
-                    Rng.Text = Format(myText, "#,##0.00")
+                    Dim myNumber As Object = CDbl(Rng.Text)
+                    Rng.Text = Format(myNumber, "#,##0.00")
                     zishu2 = zishu2 + Rng.Text.Length       '累计替换之后的字符长度
                 End If
                 s = Rng.End + 1
@@ -381,7 +381,7 @@ Abcd:
         Dim a As Word.Application
         Dim Doc As Word.Document
         Dim Sec As Word.Section
-        Dim Head As Word.HeaderFooter
+        Dim Footer As Word.HeaderFooter
         a = Globals.ThisAddIn.Application
         With a
             Doc = .ActiveDocument
@@ -389,8 +389,8 @@ Abcd:
             For Each Sec In Doc.Sections
                 ' Covers every footer type of every section; indents are cleared so the body's
                 ' first-line indent does not shift the footer text.
-                For Each Head In Sec.Footers
-                    With Head.Range
+                For Each Footer In Sec.Footers
+                    With Footer.Range
                         .Text = "地址：示例市示例路1号示例大厦三层                                       电话：000-0000000"
                         .ParagraphFormat.CharacterUnitFirstLineIndent = 0
                         .ParagraphFormat.FirstLineIndent = 0
@@ -404,14 +404,14 @@ Abcd:
         Dim a As Word.Application
         Dim Doc As Word.Document
         Dim Sec As Word.Section
-        Dim Head As Word.HeaderFooter
+        Dim Footer As Word.HeaderFooter
         a = Globals.ThisAddIn.Application
         With a
             Doc = .ActiveDocument
             On Error Resume Next
             For Each Sec In Doc.Sections
-                For Each Head In Sec.Footers
-                    With Head.Range
+                For Each Footer In Sec.Footers
+                    With Footer.Range
                         .Delete()
                     End With
                 Next
