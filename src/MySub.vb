@@ -186,11 +186,11 @@ Module MySub
                             Continue For   '目录字段盒域
                         End If
                     End If
-                    If Len(objPara.Range.Text) = 0 Then Continue For
-                    Dim myA As String, myB As String, myC As String
-                    myA = Left(objPara.Range.Text, 1)
-                    myB = Left(objPara.Range.Text, 2)
-                    myC = Left(objPara.Range.Text, 3)
+                    Dim myText As String = objPara.Range.Text
+                    If Len(myText) = 0 Then Continue For
+                    Dim myA As String, myB As String
+                    myA = Left(myText, 1)
+                    myB = Left(myText, 2)
                     ' The H1 to H4 placeholders are two characters and get replaced by the marker
                     ' of that level.
                     If myA = "H" Then '标题加入各级标题
@@ -202,7 +202,6 @@ Module MySub
                         ' A paragraph matches a marker it starts with, whatever the marker's length
                         ' (一、 and 十一、 alike); the stored length is how many characters get
                         ' replaced.
-                        Dim myText As String = objPara.Range.Text
                         For i As Integer = 1 To 20
                             If Left(myText, Len(arr(i, 1))) = arr(i, 1) Then C1.Add(paraNo, Len(arr(i, 1))) : Exit For
                             If Left(myText, Len(arr(i, 3))) = arr(i, 3) Then C3.Add(paraNo, Len(arr(i, 3))) : Exit For
